@@ -1,0 +1,17 @@
+using System.CodeDom.Compiler;
+using System.ComponentModel;
+using System.Diagnostics;
+
+namespace UpgradeSolution1Support.My
+{
+    [EditorBrowsable(EditorBrowsableState.Never)]
+    [GeneratedCode("MyTemplate", "10.0.0.0")]
+    internal class MyComputer : Microsoft.VisualBasic.Devices.Computer
+    {
+        [DebuggerHidden]
+        [EditorBrowsable(EditorBrowsableState.Never)]
+        public MyComputer()
+        {
+        }
+    }
+}
