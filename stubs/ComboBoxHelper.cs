@@ -1,0 +1,20 @@
+// Stand-in for the VB6 list methods of the upgrade tool's Artinsoft.VB6.Gui library, which
+// cannot be had here: AddItem and GetListItem on a Windows Forms ComboBox.
+using System.Runtime.CompilerServices;
+using System.Windows.Forms;
+
+namespace Artinsoft.VB6.Gui
+{
+    public static class ComboBoxHelper
+    {
+        public static void AddItem(this ComboBox comboBox, string item)
+        {
+            comboBox.Items.Add(item);
+        }
+
+        public static string GetListItem(this ComboBox comboBox, int index)
+        {
+            return comboBox.GetItemText(comboBox.Items[index]);
+        }
+    }
+}
