@@ -769,8 +769,8 @@ err1:
     End Sub
 
     Private Sub quit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles quit.Click
+        ' The Closing handler closes neu too, unless the user cancels.
         Me.Close()
-        neu.Close()
     End Sub
 
     Public Sub sdef_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles sdef.Click

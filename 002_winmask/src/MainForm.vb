@@ -82,8 +82,8 @@ Partial Friend Class MainForm
         datendatei = ""
         dattxt.Text = ""
 
-        ' Any read or parse failure jumps to errort, which only zeroes var; s_mat and sprung keep
-        ' whatever was set before the failure.
+        ' Any read or parse failure jumps to errort, which zeroes var and closes the file; s_mat
+        ' and sprung keep whatever was set before the failure.
         On Error GoTo errort
         FileOpen(1, datei, OpenMode.Input)
         datendatei = LineInput(1)
@@ -124,6 +124,7 @@ Partial Friend Class MainForm
             ' The table must end with its own "s" line, and the variable count follows it.
             If a <> "s" Then
                 MessageBox.Show("Fehler in Dateistruktur!", "fehler", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                FileClose(1)
                 Exit Sub
             End If
             a = LineInput(1)
@@ -145,6 +146,7 @@ Partial Friend Class MainForm
         Exit Sub
 errort:
         var = 0
+        FileClose(1)
     End Sub
 
     Private Sub ende_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ende.Click

@@ -1,5 +1,5 @@
 Public Class Form1Tests
-    Private ordner As String = Dialoge.NeuerOrdner()
+    Private ordner As String = Benutzer.NeuerOrdner()
     Private daten As String = IO.Path.Combine(ordner, "daten.txt")
 
     ''' <summary>The mask of ../shared/JOBS.md: raucher (0..1), zigaretten (0..200, skipped when raucher is 0), name (text of 10).</summary>
@@ -14,7 +14,7 @@ Public Class Form1Tests
         IO.File.WriteAllLines(daten, datensaetze)
         Dim maskendatei = Maske()
         Dim f As Form1 = Nothing
-        Dialoge.Beantworte(Sub() f = New Form1(), maskendatei)
+        Benutzer.Beantworte(Sub() f = New Form1(), maskendatei)
         Return f
     End Function
 
