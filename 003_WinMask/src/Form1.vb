@@ -670,6 +670,7 @@ L2:
     MessageBox.Show("Datei kann nicht geöffnet werden", "fehler", MessageBoxButtons.OK, MessageBoxIcon.Error)
     ' success False makes the constructor hide the controls and show ErrorMessage.
     success = False
+    FileClose(1)
 
   End Sub
   ' naechste_frage gibt label in zeile d, anweisung und
@@ -998,12 +999,13 @@ L0:
     'datenblock editieren
 
     s = ""
-    ' k counts all lines, empty ones included, so line pos is the pos-th physical line.
+    ' k counts the non-empty lines, as datensatz_lesen and datensaetze do, so line pos is
+    ' record pos.
     k = 0
     Do While Not EOF(2)
       s = LineInput(2)
-      k = k + 1
-      If k = pos Then
+      If s <> "" Then k = k + 1
+      If k = pos And s <> "" Then
 
         s = builder.ToString
       End If
@@ -1123,8 +1125,9 @@ L0:
   Private Sub Form1_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
     Dim Cancel As Integer = IIf(eventArgs.Cancel, 1, 0)
     Dim UnloadMode As Integer = eventArgs.CloseReason
-    ' Closing the window offers to save a filled record without the quit question of sraus(0).
-    sraus(1)
+    ' Closing the window offers to save a filled record without the quit question of sraus(0),
+    ' unless sraus(0) has already offered it and asked to quit.
+    If Not endProcess Then sraus(1)
     ' Cancel is written back unchanged, so the close is not stopped here.
     eventArgs.Cancel = Not Cancel = 0
   End Sub
@@ -1204,12 +1207,12 @@ L0:
 
       If Not textvar(varnum.Text) Then
         eingab.Focus()
-        ' Sending Enter runs the field through the same KeyPress checks. Afterwards ok is false if
-        ' the value was refused.
-        SendKeys.SendWait(Chr(13))
+        ' Passing Enter to the KeyPress handler runs the field through the same checks. Afterwards
+        ' ok is false if the value was refused.
+        eingab_KeyPress(eingab, New KeyPressEventArgs(Chr(13)))
       Else
         Texteingabe.Focus()
-        SendKeys.SendWait(Chr(13))
+        Texteingabe_KeyPress(Texteingabe, New KeyPressEventArgs(Chr(13)))
       End If
 
       If ok Then
@@ -1219,10 +1222,10 @@ L0:
     Else
       If Not textvar(varnum.Text) Then
         eingab.Focus()
-        SendKeys.SendWait(Chr(13))
+        eingab_KeyPress(eingab, New KeyPressEventArgs(Chr(13)))
       Else
         Texteingabe.Focus()
-        SendKeys.SendWait(Chr(13))
+        Texteingabe_KeyPress(Texteingabe, New KeyPressEventArgs(Chr(13)))
       End If
     End If
 
