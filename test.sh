@@ -9,7 +9,7 @@ export MONO_IOMAP=all
 status=0
 log=$(mktemp)
 for tests in 002_winmask/tests/bin/Debug/net48/winmask.Tests.dll 003_WinMask/tests/bin/Debug/net48/WinMask.Tests.dll; do
-  xvfb-run -a mono "$runner" "$tests" 2>&1 | tee -a "$log" || status=1
+  xvfb-run -a mono "$runner" "$tests" -noshadow 2>&1 | tee -a "$log" || status=1
 done
 # The closing line: the runners' totals added up.
 grep -o 'Total: [0-9]*, Errors: [0-9]*, Failed: [0-9]*, Skipped: [0-9]*' "$log" | tr -dc '0-9,\n' |
