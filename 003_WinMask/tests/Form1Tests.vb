@@ -8,11 +8,11 @@ Public Class Form1Tests
         Benutzer.SchliesseAlle()
     End Sub
 
-    ''' <summary>Writes the mask of ../shared/JOBS.md: raucher (0..1), zigaretten (0..200, skipped and missing when raucher is 0), name (text of 10).</summary>
+    ''' <summary>Writes the mask of ../shared/JOBS.md, with the line ends that the definition program saves: raucher (0..1), zigaretten (0..200, skipped and missing when raucher is 0), name (text of 10).</summary>
     Private Function Maske(Optional inhalt As String = Nothing) As String
         Dim datei = IO.Path.Combine(ordner, "maske.em1")
         IO.File.WriteAllText(datei, If(inhalt, daten & vbLf & "s" & vbLf & "1" & vbLf & "1,0,2,2,k" & vbLf & "s" & vbLf & "3" & vbLf &
-            "1,""raucher"",1,0,1,""Raucher? 0=nein 1=ja"",0" & vbLf & "2,""zigaretten"",3,0,200,""Zigaretten pro Tag"",0" & vbLf & "3,""name"",10,0,0,""Name"",2" & vbLf))
+            "1,""raucher"",1,0,1,""Raucher? 0=nein 1=ja"",0" & vbLf & "2,""zigaretten"",3,0,200,""Zigaretten pro Tag"",0" & vbLf & "3,""name"",10,0,0,""Name"",2" & vbLf).Replace(vbLf, vbCrLf))
         Return datei
     End Function
 
