@@ -12,8 +12,10 @@ namespace Artinsoft.VB6.Gui
             comboBox.Items.Add(item);
         }
 
+        // Like the VB6 List property, an index outside the list gives an empty string.
         public static string GetListItem(this ComboBox comboBox, int index)
         {
+            if (index < 0 || index >= comboBox.Items.Count) return "";
             return comboBox.GetItemText(comboBox.Items[index]);
         }
     }

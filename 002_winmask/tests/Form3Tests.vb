@@ -44,6 +44,22 @@ Public Class Form3Tests
         Assert.Equal({"s", "2", "1,0,2,2,k", "1,k,2,3,k", "s"}, IO.File.ReadAllLines(maske).Skip(1).Take(5))
     End Sub
 
+    <Fact>
+    Public Sub DefinesTheFirstRuleOfADefinition()
+        maske = MainFormTests.Definition(IO.Path.GetDirectoryName(maske), MainFormTests.Variablen)
+        Dim f = MainFormTests.Oeffne(maske)
+        f.sdef.PerformClick()
+        Dim r = Form3.DefInstance
+        Assert.True(r.Visible)
+        Assert.Equal({"1", "1", ""}, {r.anzahl.Text.Trim(), r.aktuell.Text, r.ursprung.Text})
+        Regel(r, 1, "1", 2, 3, "k")
+        Benutzer.Beantworte(Sub() r.ende.PerformClick())
+        Benutzer.Beantworte(Sub() f.speichern.PerformClick(), "Yes")
+        Assert.Equal({"s", "1", "1,1,2,3,k", "s", "3"}, IO.File.ReadAllLines(maske).Skip(1).Take(5))
+        MainFormTests.Waehle(maske)
+        Assert.Equal({1.0, 1.0, 2.0, 3.0}, {s_mat(1, 1), s_mat(2, 1), s_mat(3, 1), s_mat(4, 1)})
+    End Sub
+
     <Theory>
     <InlineData(1, "", 2, 2, "5", "Sprunganweisung nicht vollständig definiert!")>
     <InlineData(3, "1", 2, 2, "5", "Sprungvariable darf keine Zeichenvariable sein!")>
