@@ -1,6 +1,5 @@
 // Stand-in for the VB6 list methods of the upgrade tool's Artinsoft.VB6.Gui library, which
 // cannot be had here: AddItem and GetListItem on a Windows Forms ComboBox.
-using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 
 namespace Artinsoft.VB6.Gui
