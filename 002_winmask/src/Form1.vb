@@ -97,7 +97,7 @@ Partial Friend Class Form1
 
         ' Stringlänge korrekt eintragen (wenigstens darf sie nicht zu klein sein!)
 
-        If stringvar(pos) Then
+        If zeichen.Checked Then
             If Val(breit.Text) > 255 Then
                 MessageBox.Show("Breite zu groß gewählt! Die maximale Breite für Textvariablen beträgt 255 Zeichen.", "fehler", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 ein_ok = False
@@ -347,7 +347,8 @@ Partial Friend Class Form1
 
         End If
         If zeichen.ToString <> "" Then
-            PrintLine(1, "ZV_laenge V" & zeichen.ToString & "=" & ze.ToString & "*239;")
+            ' q counted every text variable above; ze restarts at each line break.
+            PrintLine(1, "ZV_laenge V" & zeichen.ToString & "=" & q.ToString & "*239;")
 
         End If
 
@@ -383,6 +384,7 @@ Partial Friend Class Form1
         MessageBox.Show(prog_hilf, System.Windows.Forms.Application.ProductName)
         Exit Sub
 err1:
+        FileClose(1)
         MessageBox.Show("Datei kann nicht geöffnet werden!", "fehler", MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Sub
 
@@ -392,7 +394,7 @@ err1:
         With cdl3Save
             .Filter = "Almo Syntax File (*.alm)|*.alm"
             .FilterIndex = 0
-            .ShowDialog()
+            If .ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Function
             almo_datei = .FileName
         End With
         Exit Function
@@ -547,8 +549,8 @@ err1:
         vnum.Text = Str(pos)
 
         If akt_pos = 0 Then
-            ' A read error jumps to err1, which skips filling the fields but still shows the file
-            ' names.
+            ' A read error jumps to err1, which closes the file and skips filling the fields but
+            ' still shows the file names.
             On Error GoTo err1
 
             FileOpen(1, datei, OpenMode.Input)
@@ -621,6 +623,7 @@ err1:
         End If
         'load
 err1:
+        FileClose(1)
 
 
         display()
@@ -657,10 +660,13 @@ err1:
         result = MessageBox.Show("Wenn Sie Änderungen nicht gespeichert haben, gehen diese verloren! Wollen Sie die Änderungen speichern?", "speichern", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
 
 
-        ' Yes saves without the overwrite question, Cancel keeps the form open, and No closes
-        ' without saving.
+        ' Yes saves without the overwrite question, Cancel or a failed save keeps the form open,
+        ' and No closes without saving.
         If result = System.Windows.Forms.DialogResult.Yes Then
-            sichern(False)
+            If Not sichern(False) Then
+                eventArgs.Cancel = True
+                Exit Sub
+            End If
         ElseIf result = System.Windows.Forms.DialogResult.Cancel Then
             eventArgs.Cancel = True
             Exit Sub
@@ -781,7 +787,7 @@ err1:
         sichern(True)
     End Sub
 
-    Private Sub sichern(ByRef dialog As Boolean)
+    Private Function sichern(ByRef dialog As Boolean) As Boolean
         Dim strg As New System.Text.StringBuilder
         Dim tmp_sum As String = ""
         Dim tmp_o As String
@@ -858,16 +864,18 @@ err1:
                     PrintLine(1, strg.ToString)
                 Next xi
                 FileClose(1)
+                sichern = True
             Else
                 MessageBox.Show("Definitionen nicht gespeichert", System.Windows.Forms.Application.ProductName)
             End If
         End If
-        Exit Sub
+        Exit Function
 err1:
+        FileClose(1)
         MessageBox.Show("Definitionsdatei kann nichtgeöffnet werden", "fehler", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        Exit Sub
+        Exit Function
         Resume Next
-    End Sub
+    End Function
 
     Public Sub spss_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles spss.Click
         Form4.DefInstance.Show()

@@ -29,8 +29,8 @@ Friend Class Form3
     End Property
 
     Public Shared Function CreateInstance() As Form3
+        ' The constructor's ReLoadForm call has run Form_Load already.
         Dim theInstance As New Form3()
-        theInstance.Form_Load()
         Return theInstance
     End Function
 
@@ -333,7 +333,7 @@ Friend Class Form3
 				' A target value outside u/o is rejected only for numeric targets. For string
 				' targets the check is the trimmed length against laen instead. For example, "abc"
 				' fails when laen(c) = 2.
-				If (Val(sprungwert.Text) < u(c) Or Val(sprungwert.Text) > o(c)) Then
+				If stringvar(c) Or (Val(sprungwert.Text) < u(c) Or Val(sprungwert.Text) > o(c)) Then
 					If Not stringvar(c) Then
 						okay = False
 					ElseIf sprungwert.Text.Trim.Length > laen(c) Then 

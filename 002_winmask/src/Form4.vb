@@ -106,7 +106,7 @@ A:
                     Variablennamen(j) = "V" & j.ToString
                     Namensfehler = True
                 Else
-                    Variablennamen(j) = lbl(j)
+                    Variablennamen(j) = spstr
                 End If
                 If Not stringvar(j) Then
                     Cerr = spssSetVarName(Cout, Variablennamen(j), 0)
@@ -155,6 +155,11 @@ A:
             speicher = LineInput(2)
             If speicher <> "" Then
                 c = 1
+                ' Fields that a short line leaves out are missing.
+                For y As Integer = 1 To var
+                    Werte(y) = -1.0E+308
+                    Values(y) = ""
+                Next
                 z = ""
                 kommentar = False
                 stringwert = False
@@ -265,6 +270,7 @@ f1:
         Exit Sub
 
 d0:
+        FileClose(2)
         MessageBox.Show("Fehler beim Öffnen der Datendatei!", "fehler", MessageBoxButtons.OK, MessageBoxIcon.Stop)
         spssCloseWrite(Cout)
         Exit Sub

@@ -90,8 +90,8 @@ ex_error:
 	
     Private Sub ex_export()
         Dim zeichen As String = ""
-        ' Indices run 1 to var; 0 is unused. werte and str are not cleared between lines, so
-        ' columns a short line leaves out keep the previous line's values.
+        ' Indices run 1 to var; 0 is unused. werte and str are cleared for each line, so columns
+        ' a short line leaves out are exported as missing.
         Dim werte(var) As Double
         Dim str(var) As String
         Dim lbb(var) As String
@@ -140,6 +140,10 @@ ex_error:
             If c <> "" Then
 
                 b = 1
+                For v = 1 To var
+                    werte(v) = -1.0E+308
+                    str(v) = ""
+                Next v
                 Dim a As String
                 Dim sapo As Boolean
                 Dim sastr As Boolean

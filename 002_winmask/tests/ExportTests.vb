@@ -22,6 +22,9 @@ Public Class ExportTests
             "schreibe v1:3 in Datei2 '" & prog & ".dir' format direkt;", "zu lese", "ende", "",
             "anfang", "p=6;", "Variable=V1:3;", "Option8=Datei1'" & prog & ".ink';", "Option1=1;", "ep", "gp", "ende", "",
             "anfang", "schreibe NUB in datei1'" & prog & ".nub';", "ende"}, IO.File.ReadAllLines(prog & ".alm"))
+        IO.File.Delete(prog & ".alm")
+        Assert.Equal({"Save As"}, Benutzer.Beantworte(Sub() f.almo.PerformClick(), "Cancel"))
+        Assert.False(IO.File.Exists(prog & ".alm"))
     End Sub
 
     <Fact>
@@ -39,6 +42,15 @@ Public Class ExportTests
         Assert.Contains("Ganzzahlvariable 4 Byte= V3;", zeilen)
         Assert.Contains("Dezimalzahlvariable 4 Byte= V4;", zeilen)
         Assert.Contains("Zeichenvariable=V2;", zeilen)
+    End Sub
+
+    <Fact>
+    Public Sub CountsEveryTextVariableForAlmo()
+        MainFormTests.Definition(ordner, "21" & vbLf & String.Concat(Enumerable.Range(1, 21).Select(Function(i) i & ",""t" & i & """,5,0,0,"""",2" & vbLf)))
+        Dim f = MainFormTests.Oeffne(maske)
+        Dim prog = IO.Path.Combine(ordner, "prog.alm")
+        Benutzer.Beantworte(Sub() f.almo.PerformClick(), prog, "OK")
+        Assert.Contains("21=21*239;", IO.File.ReadAllLines(prog))
     End Sub
 
     ''' <summary>Exports the records with the header and missing-value choices named, as Form1's menu opens the export.</summary>
@@ -67,6 +79,7 @@ Public Class ExportTests
         Assert.Equal({"V1;V2;V3", """0""; ;"" """}, Csv("lab_number", Nothing, "0 kw ' '").Skip(1))
         Assert.Equal({"raucher;zigaretten;name", """1"";""7"";""Ina"""}, Csv("lab_name", Nothing, "1 7 'Ina'").Skip(1))
         Assert.Equal({"""1"";""7"";""Ina"""}, Csv(Nothing, Nothing, "1 7 'Ina'").Skip(1))
+        Assert.Equal({"""1"";""20"";""Hans""", """0"";""kw"";"""""}, Csv(Nothing, "mis_kw", "1 20 'Hans'", "0").Skip(1))
     End Sub
 
     <Fact>

@@ -52,6 +52,10 @@ Public Class Form1Tests
         f.breit.Text = "240"
         Assert.StartsWith("Achtung: Maximale Breite für Textvariablen in Almo", Benutzer.Beantworte(Sub() f.zurueck.PerformClick()).Single())
         Assert.Equal(240, laen(3))
+        f.zeichen.Checked = True
+        f.breit.Text = "256"
+        Assert.StartsWith("Breite zu groß gewählt!", Benutzer.Beantworte(Sub() f.vor.PerformClick()).Single())
+        Assert.Equal("2 zigaretten", Zeigt(f))
     End Sub
 
     <Fact>
@@ -115,6 +119,18 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub SavesAfterAVariableLineThatCannotBeRead()
+        MainFormTests.Definition(ordner, "2" & vbLf & "1,""raucher"",1,0,1,"""",0" & vbLf & "2,""zigaretten"",drei,0,200,"""",0" & vbLf)
+        Dim f = MainFormTests.Oeffne(maske)
+        f.label.Text = "raucher"
+        f.breit.Text = "1"
+        f.og.Text = "1"
+        Assert.Equal({"Beim Speichern werden eventuell bestehende Variablendefinitionen überschrieben. Jetzt speichern?"},
+                     Benutzer.Beantworte(Sub() f.speichern.PerformClick(), "Yes"))
+        Assert.Equal("1,""raucher"",1,0,1,"""",0", IO.File.ReadAllLines(maske)(2))
+    End Sub
+
+    <Fact>
     Public Sub ListsEveryVariableWithItsJumpRoles()
         Dim f = MainFormTests.Oeffne(maske)
         f.Dict_but.PerformClick()
@@ -140,5 +156,18 @@ Public Class Form1Tests
         Assert.Equal(gespeichert, IO.File.Exists(maske))
         Assert.Equal(bleibt, f.Visible)
         Assert.Equal(bleibt, Not start.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub QuittingWithYesKeepsARefusedVariableOnScreen()
+        Dim f = MainFormTests.Oeffne(maske)
+        Dim start = MainForm.DefInstance
+        IO.File.Delete(maske)
+        f.breit.Text = "0"
+        Assert.Equal({"Wenn Sie Änderungen nicht gespeichert haben, gehen diese verloren! Wollen Sie die Änderungen speichern?", "ungültige Breitenangabe!"},
+                     Benutzer.Beantworte(Sub() f.quit.PerformClick(), "Yes"))
+        Assert.False(IO.File.Exists(maske))
+        Assert.True(f.Visible)
+        Assert.False(start.IsDisposed)
     End Sub
 End Class

@@ -51,7 +51,11 @@ Public Class Form3Tests
         f.sdef.PerformClick()
         Dim r = Form3.DefInstance
         Assert.True(r.Visible)
-        Assert.Equal({"1", "1", ""}, {r.anzahl.Text.Trim(), r.aktuell.Text, r.ursprung.Text})
+        Assert.Equal({"1", "1", "", "", ""}, {r.anzahl.Text.Trim(), r.aktuell.Text, r.ursprung.Text, r.urwert.Text, r.sprungwert.Text})
+        Assert.Equal({"Sprungdefinitionen werden gespeichert"}, Benutzer.Beantworte(Sub() r.ende.PerformClick()))
+        Assert.Equal(0, sprung)
+        f.sdef.PerformClick()
+        r = Form3.DefInstance
         Regel(r, 1, "1", 2, 3, "k")
         Benutzer.Beantworte(Sub() r.ende.PerformClick())
         Benutzer.Beantworte(Sub() f.speichern.PerformClick(), "Yes")
@@ -66,6 +70,7 @@ Public Class Form3Tests
     <InlineData(1, "1", 3, 2, "5", "Variablenbereich der Zielvariablen ungültig!")>
     <InlineData(1, "2", 2, 2, "5", "Wert der Sprungvariable ausserhalb der Ober-/Untergrenzen!")>
     <InlineData(1, "1", 2, 2, "201", "Wert der Zielvariable(n) ausserhalb der Ober-/Untergrenzen oder Breite der Zielvariable bei Zeichnvariablen überschritten!")>
+    <InlineData(1, "1", 3, 3, "abcdefghijk", "Wert der Zielvariable(n) ausserhalb der Ober-/Untergrenzen oder Breite der Zielvariable bei Zeichnvariablen überschritten!")>
     <InlineData(1, "1", 3, 3, "12345678901", "Wert der Zielvariable(n) ausserhalb der Ober-/Untergrenzen oder Breite der Zielvariable bei Zeichnvariablen überschritten!")>
     Public Sub RefusesInvalidRules(quelle As Integer, wert As String, von As Integer, bis As Integer, ziel As String, meldung As String)
         Dim f = MainFormTests.Oeffne(maske)

@@ -48,8 +48,8 @@ Public Class SpssTests
     <Fact>
     Public Sub FallsBackToTheNumberForARefusedName()
         Assert.Equal({"Für mindestens eine Variable war der vorhandene Variablenname nicht SPSS-kompartibel. Es wurde statt dessen die Variablennummer als Name verwendet!",
-                      "Spss-file als " & sav & " erfolgreich angelegt."}, Exportiere("nam_opt", "mein gewicht", {"OK", "OK"}, "1 72.5 'Hans' 20"))
-        Assert.Equal({"""raucher"",""V2"",""name"",""zigaretten""", "1.000000,72.500000,""Hans"",20.000000"}, Gelesen().Take(2))
+                      "Spss-file als " & sav & " erfolgreich angelegt."}, Exportiere("nam_opt", "mein gewicht", {"OK", "OK"}, "1 72.5 'Hans' 20", "0 5"))
+        Assert.Equal({"""raucher"",""V2"",""name"",""zigaretten""", "1.000000,72.500000,""Hans"",20.000000", "0.000000,5.000000,"""","}, Gelesen().Take(3))
     End Sub
 
     <Fact>
