@@ -549,7 +549,7 @@ L2:
       .ShowDialog() 'dialogbox anzeigen
     End With
     s1 = CommonDialog1Open.FileName
-    If s1 = "" Then Exit Sub
+    If s1 = "" Then GoTo L2
     On Error GoTo L2
     FileOpen(1, s1, OpenMode.Input)
 
@@ -787,7 +787,7 @@ L2:
           eingab.Visible = True
           Label3.Visible = True
           If wert(i) > -10 ^ 308 Then
-            eingab.Text = wert(i).ToString
+            eingab.Text = komma(wert(i).ToString)
           Else
             eingab.Text = ""
           End If
@@ -803,12 +803,13 @@ L2:
           End If
         End If
       Else
-        ' Moving past the last field asks to save the record. varnum is not changed here, so after
-        ' a declined save the next line returns to the last field.
+        ' Moving past the last field asks to save the record. After a declined save the last field
+        ' stays on screen, and its jump rules, which have run already, do not run again.
         speichern()
+        Exit Do
       End If
 
-      ' i is reset to the field actually on screen. After speichern this may be field 1 again.
+      ' i is reset to the field actually on screen.
       i = CInt(varnum.Text)
 
       If Not textvar(i) Then
@@ -847,7 +848,7 @@ L2:
                 'displayanzeige, falls variable unter neuer nummer noch einmal abgefragt wird
                 If Not textvar(i) Then
                   If wert(i) > -10 ^ 308 Then
-                    eingab.Text = wert(i).ToString
+                    eingab.Text = komma(wert(i).ToString)
                   Else
                     eingab.Text = ""
                   End If

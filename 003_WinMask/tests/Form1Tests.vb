@@ -69,6 +69,18 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub AsksOnceWhenARuleFillsTheLastVariable()
+        IO.File.WriteAllText(daten, "")
+        Dim maskendatei = Maske()
+        IO.File.WriteAllText(maskendatei, IO.File.ReadAllText(maskendatei).Replace("1,0,2,2,k", "1,0,2,3,k"))
+        Dim f As Form1 = Nothing
+        Benutzer.Beantworte(Sub() f = New Form1(), maskendatei)
+        Assert.Equal({"Datensatz speichern?"}, Benutzer.Beantworte(Sub() Benutzer.Tippe(f.eingab, "0"), "No"))
+        Assert.Equal("3|name||2|kw|1|0", Zeigt(f))
+        Assert.Empty(IO.File.ReadAllLines(daten))
+    End Sub
+
+    <Fact>
     Public Sub ChecksTypedValues()
         Dim f = Starte()
         Assert.Equal({"Wert ausserhalb Ober- oder Untergrenze (0 / 1)"}, Benutzer.Beantworte(Sub() Benutzer.Tippe(f.eingab, "5")))
@@ -145,6 +157,24 @@ Public Class Form1Tests
         Benutzer.Beantworte(Sub() f.aus.PerformClick(), "Yes")
         Assert.False(f.f_go.Visible)
         Assert.Equal("", f.edpos.Text)
+    End Sub
+
+    <Fact>
+    Public Sub KeepsTheDecimalsOfALoadedValueUnderACommaCulture()
+        Dim kultur = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            IO.File.WriteAllLines(daten, {"72.5"})
+            Dim maskendatei = Maske(daten & vbLf & "1" & vbLf & "1,""gewicht"",5,0,200,""Gewicht"",1" & vbLf)
+            Dim f As Form1 = Nothing
+            Benutzer.Beantworte(Sub() f = New Form1(), maskendatei)
+            f.ein.PerformClick()
+            Benutzer.Beantworte(Sub() f.f_go.PerformClick(), "1")
+            Benutzer.Beantworte(Sub() Benutzer.Tippe(f.eingab, vbCr), "Yes")
+            Assert.Equal({"72.5"}, IO.File.ReadAllLines(daten))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = kultur
+        End Try
     End Sub
 
     <Fact>
