@@ -528,10 +528,10 @@ err1:
     Private Sub Form_Load()
         Dim xx As Double
         Dim hilf1 As String
-        Dim dummy3 As Object
-        Dim dummy2 As Integer
-        Dim dummy4, dummy5 As Double
-        Dim dummy4A As String
+        Dim dummy As Object
+        Dim breite As Integer
+        Dim untergrenze, obergrenze As Double
+        Dim anweisungstext As String
         Dim vtyp As Integer
         Dim akt_pos As Integer
         akt_pos = 0
@@ -580,18 +580,18 @@ err1:
                     FileClose(1)
                     Exit Sub
                 End If
-                Input(1, dummy3)
+                Input(1, dummy)
                 Input(1, hilf1)
-                Input(1, dummy2)
-                Input(1, dummy4)
-                Input(1, dummy5)
-                Input(1, dummy4A)
+                Input(1, breite)
+                Input(1, untergrenze)
+                Input(1, obergrenze)
+                Input(1, anweisungstext)
                 Input(1, vtyp)
                 lbl(xx) = hilf1
-                laen(xx) = dummy2
-                u(xx) = dummy4
-                o(xx) = dummy5
-                an(xx) = dummy4A
+                laen(xx) = breite
+                u(xx) = untergrenze
+                o(xx) = obergrenze
+                an(xx) = anweisungstext
                 ' The first "=" assigns and the second compares, so dez(xx) becomes True only for
                 ' type code 1, and stringvar(xx) only for code 2. Code 0 leaves both False,
                 ' meaning integer. These are the codes sichern writes.

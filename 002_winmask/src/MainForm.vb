@@ -71,10 +71,10 @@ Partial Friend Class MainForm
         oeffnen()
     End Sub
     Private Sub oeffnen()
-        Dim low As Double
-        Dim a, g, zv As String
-        Dim Symonx, linb As Double
-        Dim iw As Double
+        Dim ursprung As Double
+        Dim a, sprungwert, urwert As String
+        Dim von, bis As Double
+        Dim iw As Integer
 
         a = ""
         ' The data file name comes from the definition file, so the old one is cleared first and a
@@ -98,25 +98,25 @@ Partial Friend Class MainForm
             ReDim s_mat(5, sprung)
 
             For iw = 1 To sprung
-                Input(1, low)
-                Input(1, zv)
-                Input(1, Symonx)
-                Input(1, linb)
-                Input(1, g)
-                s_mat(1, CInt(iw)) = low
+                Input(1, ursprung)
+                Input(1, urwert)
+                Input(1, von)
+                Input(1, bis)
+                Input(1, sprungwert)
+                s_mat(1, iw) = ursprung
                 ' "k" is stored as -(10 ^ 308), since Val("k") would give 0 and look like a real
                 ' value.
-                If zv = "k" Then
-                    s_mat(2, CInt(iw)) = -(10 ^ 308)
+                If urwert = "k" Then
+                    s_mat(2, iw) = -(10 ^ 308)
                 Else
-                    s_mat(2, CInt(iw)) = Val(zv)
+                    s_mat(2, iw) = Val(urwert)
                 End If
-                s_mat(3, CInt(iw)) = Symonx
-                s_mat(4, CInt(iw)) = linb
-                If g = "k" Then
-                    s_mat(5, CInt(iw)) = -(10 ^ 308)
+                s_mat(3, iw) = von
+                s_mat(4, iw) = bis
+                If sprungwert = "k" Then
+                    s_mat(5, iw) = -(10 ^ 308)
                 Else
-                    s_mat(5, CInt(iw)) = Val(g)
+                    s_mat(5, iw) = Val(sprungwert)
                 End If
             Next
 

@@ -524,19 +524,19 @@ L2:
   Private Sub Form_Load()
 
     Dim s1 As String
-    Dim c As Integer
-    Dim lab As String
-    Dim lab1 As String
+    Dim vtyp As Integer
+    Dim hilf1 As String
+    Dim anweisungstext As String
     Dim d As Integer
-    Dim l As Integer
-    Dim a As Integer
+    Dim dummy As Integer
+    Dim breite As Integer
     Dim u As Double
     Dim o As Double
-    Dim w1 As String
-    Dim w2 As String
-    Dim w3 As String
-    Dim w4 As String
-    Dim w5 As String
+    Dim ursprung As String
+    Dim urwert As String
+    Dim von As String
+    Dim bis As String
+    Dim sprungwert As String
 
     anz = 0 ' anfangswert des richtigzählers
     pos = 0  ' anfangswert für neue eingabe
@@ -554,14 +554,14 @@ L2:
     FileOpen(1, s1, OpenMode.Input)
 
     datendatei = LineInput(1)
-    lab = LineInput(1)
+    hilf1 = LineInput(1)
 
     'prüfe auf sprungliste
-    If lab = "s" Then
+    If hilf1 = "s" Then
       'sprungliste existiert
 
-      lab = LineInput(1)
-      sprung = Val(lab)
+      hilf1 = LineInput(1)
+      sprung = Val(hilf1)
 
       ' s_mat is used from index 1 in both dimensions. Column 1 holds the field whose value is
       ' tested, 2 the value it must equal, 3 and 4 the first and last field affected, and 5 the
@@ -570,40 +570,40 @@ L2:
 
       For zaehler As Integer = 1 To sprung
 
-        Input(1, w1)  '  vvar
-        Input(1, w2)  '  wert
-        Input(1, w3)  '  laar
-        Input(1, w4)  '  lain
-        Input(1, w5)  '  na_ziel
+        Input(1, ursprung)
+        Input(1, urwert)
+        Input(1, von)
+        Input(1, bis)
+        Input(1, sprungwert)
 
-        s_mat(1, zaehler) = w1
+        s_mat(1, zaehler) = ursprung
         ' "k" stands for the empty marker. As a condition it matches an empty field; as a fill
         ' value it empties the field.
-        If w2 = "k" Then
+        If urwert = "k" Then
           s_mat(2, zaehler) = -(10 ^ 308)
         Else
-          s_mat(2, zaehler) = Val(w2)
+          s_mat(2, zaehler) = Val(urwert)
         End If
 
-        s_mat(3, zaehler) = w3
+        s_mat(3, zaehler) = von
 
-        s_mat(4, zaehler) = w4
+        s_mat(4, zaehler) = bis
 
-        If w5 = "k" Then
+        If sprungwert = "k" Then
           s_mat(5, zaehler) = -(10 ^ 308)
         Else
-          s_mat(5, zaehler) = Val(w5)
+          s_mat(5, zaehler) = Val(sprungwert)
         End If
 
       Next zaehler
 
-      lab = LineInput(1)
-      If lab <> "s" Then
+      hilf1 = LineInput(1)
+      If hilf1 <> "s" Then
         MessageBox.Show("Fehler in Dateistruktur!", "fehler", MessageBoxButtons.OK, MessageBoxIcon.Error)
         GoTo L2
       Else
         'einlesen Variablenanzahl
-        lab = LineInput(1)
+        hilf1 = LineInput(1)
       End If
 
     Else
@@ -612,7 +612,7 @@ L2:
     End If
 
     ' Index 0 of every per-field array stays unused; fields run from 1 to var.
-    var = Val(lab) 'var schon bekannt
+    var = Val(hilf1) 'var schon bekannt
     ReDim lbl(0 To var)
     ReDim laen(0 To var)
     ReDim wert(0 To var)
@@ -628,23 +628,23 @@ L2:
     'datensatzvorgaben einlesen
     While Not EOF(1)
       d = d + 1
-      ' Seven items per field: l, then the name, maximum length, lower and upper limit,
+      ' Seven items per field: its number, then the name, maximum length, lower and upper limit,
       ' instruction, and a type code (1 decimal number, 2 text, anything else whole number).
-      Input(1, l)
-      Input(1, lab)
-      Input(1, a)
+      Input(1, dummy)
+      Input(1, hilf1)
+      Input(1, breite)
       Input(1, u)
       Input(1, o)
-      Input(1, lab1)
-      Input(1, c)
+      Input(1, anweisungstext)
+      Input(1, vtyp)
 
-      lbl(d) = lab
-      laen(d) = a
+      lbl(d) = hilf1
+      laen(d) = breite
       ug(d) = u
       og(d) = o
-      an(d) = lab1
-      dez(d) = (c = 1)
-      textvar(d) = (c = 2)
+      an(d) = anweisungstext
+      dez(d) = (vtyp = 1)
+      textvar(d) = (vtyp = 2)
 
     End While
     FileClose(1)
