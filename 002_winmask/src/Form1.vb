@@ -672,7 +672,7 @@ err1:
             Exit Sub
         End If
 
-        neu.Close()
+        MainForm.DefInstance.Close()
 
     End Sub
 
@@ -775,7 +775,7 @@ err1:
     End Sub
 
     Private Sub quit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles quit.Click
-        ' The Closing handler closes neu too, unless the user cancels.
+        ' The Closing handler closes the hidden MainForm too, unless the user cancels.
         Me.Close()
     End Sub
 

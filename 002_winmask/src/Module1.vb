@@ -16,13 +16,4 @@ Module Module1
     Public stringvar() As Boolean 'zeichenvariable
     Public datei As String = "" 'definitionsdatei
     Public datendatei As String = ""
-
-    ''' <summary>
-    ''' The start window, hidden while Form1 is open; Form1 closes it to end the program.
-    ''' </summary>
-    Public ReadOnly Property neu As MainForm
-        Get
-            Return MainForm.DefInstance
-        End Get
-    End Property
 End Module
