@@ -64,11 +64,11 @@ A:
         Dim z As String = ""
         Dim Zeichen, dateiname As String
         ' Arrays are 1-based with var entries, and index 0 is unused.
-        Dim Werte(var) As Double, Values(var) As String, Variablennamen(var) As String
+        Dim Werte(var) As Double, Texte(var) As String, Variablennamen(var) As String
         Dim Keywerte(var) As Double
         Dim Namensfehler As Boolean = False
-        Dim stringwert As Boolean = False
-        Dim kommentar As Boolean
+        Dim im_text As Boolean = False
+        Dim textfeld As Boolean
         Dim speicher As String
         Dim spstr As String
         Dim c, x As Integer
@@ -158,15 +158,15 @@ A:
                 ' Fields that a short line leaves out are missing.
                 For y As Integer = 1 To var
                     Werte(y) = -1.0E+308
-                    Values(y) = ""
+                    Texte(y) = ""
                 Next
                 z = ""
-                kommentar = False
-                stringwert = False
+                textfeld = False
+                im_text = False
                 For x = 1 To speicher.Length
                     Zeichen = Mid(speicher, x, 1)
-                    If Zeichen = "'" Then kommentar = True
-                    If Not kommentar Then
+                    If Zeichen = "'" Then textfeld = True
+                    If Not textfeld Then
                         If Zeichen = " " Then
                             Werte(c) = Val(z)
                             z = ""
@@ -191,15 +191,15 @@ A:
                             Werte(c) = Val(z)
                         End If
                     Else
-                        If stringwert Then
+                        If im_text Then
                             If Zeichen = "'" Then
-                                Values(c) = z
+                                Texte(c) = z
                                 ' A quoted value at the end of the line does not advance c, so a
                                 ' last text field in column var does not trip the overflow check.
                                 If x < speicher.Length Then
                                     c = c + 1
                                 End If
-                                stringwert = False
+                                im_text = False
                                 If c > var Then
                                     FileClose(2)
                                     GoTo f0
@@ -209,12 +209,12 @@ A:
                             End If
                         Else
                             If Zeichen = "'" Then
-                                stringwert = True
+                                im_text = True
                             Else
                                 ' After a closing quote only a space may follow. Any other
                                 ' character aborts the whole export.
                                 If Zeichen = " " Then
-                                    kommentar = False
+                                    textfeld = False
                                     z = ""
                                 Else
                                     FileClose(2)
@@ -234,7 +234,7 @@ A:
                             Cerr = spssSetValueNumeric(Cout, Keywerte(y), Werte(y))
                         End If
                     Else
-                        Cerr = spssSetValueChar(Cout, Keywerte(y), Values(y))
+                        Cerr = spssSetValueChar(Cout, Keywerte(y), Texte(y))
                     End If
                     If Cerr <> 0 Then
                         FileClose(2)

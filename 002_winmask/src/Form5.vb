@@ -90,10 +90,10 @@ ex_error:
 	
     Private Sub ex_export()
         Dim zeichen As String = ""
-        ' Indices run 1 to var; 0 is unused. werte and str are cleared for each line, so columns
+        ' Indices run 1 to var; 0 is unused. werte and texte are cleared for each line, so columns
         ' a short line leaves out are exported as missing.
         Dim werte(var) As Double
-        Dim str(var) As String
+        Dim texte(var) As String
         Dim lbb(var) As String
         Dim a2 As String
         Dim c As String
@@ -142,14 +142,14 @@ ex_error:
                 b = 1
                 For v = 1 To var
                     werte(v) = -1.0E+308
-                    str(v) = ""
+                    texte(v) = ""
                 Next v
                 Dim a As String
-                Dim sapo As Boolean
-                Dim sastr As Boolean
+                Dim textfeld As Boolean
+                Dim im_text As Boolean
                 a = ""
-                sapo = False
-                sastr = False
+                textfeld = False
+                im_text = False
 
                 ' Each line holds space-separated fields in variable order; a field starting with
                 ' ' is text up to the next ', and must then be followed by a space or the line
@@ -157,9 +157,9 @@ ex_error:
                 For v = 1 To c.Length
                     zeichen = Mid(c, v, 1)
                     If zeichen = "'" Then
-                        sapo = True
+                        textfeld = True
                     End If
-                    If sapo = False Then
+                    If textfeld = False Then
                         If zeichen = " " Then
                             werte(b) = Val(a)
                             a = ""
@@ -184,15 +184,15 @@ ex_error:
                             werte(b) = Val(a)
                         End If
                     Else
-                        If sastr = True Then
+                        If im_text = True Then
                             If zeichen = "'" Then
-                                str(b) = a
+                                texte(b) = a
                                 ' A quoted field at the line end must not advance b, or a full
                                 ' line would count var+1 fields.
                                 If v < c.Length Then
                                     b = b + 1
                                 End If
-                                sastr = False
+                                im_text = False
                                 If b > var Then
                                     FileClose(2)
                                     GoTo schwerer_fehler
@@ -203,9 +203,9 @@ ex_error:
 
                         Else
                             If zeichen = "'" Then
-                                sastr = True
+                                im_text = True
                             ElseIf zeichen = " " Then
-                                sapo = False
+                                textfeld = False
                                 a = ""
                             Else
                                 ' Any other character after a closing quote is a structure error.
@@ -228,7 +228,7 @@ ex_error:
                             a2 = a2 & ChrW(34) & werte(v) & ChrW(34)
                         End If
                     Else
-                        a2 = a2 & ChrW(34) & str(v) & ChrW(34)
+                        a2 = a2 & ChrW(34) & texte(v) & ChrW(34)
                     End If
                     If v < var Then a2 = a2 & ";"
                 Next v

@@ -353,8 +353,8 @@ L0:
     Dim zeile As String
     zeile = ""
     Dim fertig As Boolean = False
-    Dim string_wert As Boolean = False
-    Dim st_wert As Boolean = False
+    Dim textfeld As Boolean = False
+    Dim im_text As Boolean = False
     Dim n As Integer
     Dim t As Double
 
@@ -377,10 +377,10 @@ L0:
 
             c = Mid(zeile, n, 1)
 
-            ' string_wert marks that the current field is a text field. st_wert marks being
-            ' between its apostrophes.
-            If c = "'" Then string_wert = True
-            If Not string_wert Then
+            ' textfeld marks that the current field is a text field. im_text marks being between
+            ' its apostrophes.
+            If c = "'" Then textfeld = True
+            If Not textfeld Then
 
               If c = " " Then
                 'neue variable beginnen
@@ -413,8 +413,8 @@ L0:
               End If
 
             Else
-              'string abspeichern -> st_wert = true
-              If st_wert Then
+              'string abspeichern -> im_text = true
+              If im_text Then
                 If c = "'" Then
                   'setze text
                   If datenstruktur <> " " Then
@@ -430,7 +430,7 @@ L0:
                     variable = variable + 1
                   End If
 
-                  st_wert = False
+                  im_text = False
                   If variable > var Then
                     FileClose(1)
                     GoTo L2
@@ -441,12 +441,12 @@ L0:
               Else
                 ' kein '
 
-                If c = "'" Then ' Erkennung string anfang-> setze strwert
-                  st_wert = True
+                If c = "'" Then ' Erkennung string anfang-> setze im_text
+                  im_text = True
                 Else
                   If c = " " Then
                     'weiter zur nächsten variablen
-                    string_wert = False
+                    textfeld = False
                     datenstruktur = ""
                   Else
 
@@ -1454,13 +1454,12 @@ L0:
     Dim variabler As System.Text.StringBuilder 'aktuell zu schreibende variable
     Dim i As Integer 'index für zeichen in zeile
     Dim datenbuilder As System.Text.StringBuilder
-    ' Here pos is a local row counter that hides the edit position field. textframe likewise hides
-    ' the control.
+    ' Here pos is a local row counter that hides the edit position field.
     Dim pos As Integer 'index in datenbuilder (aktuell zu bearbeitende position)
     Dim spaltenbreite() As Integer 'array für berechnete spaltenbreiten
-    Dim hinweis As Boolean
+    Dim textfeld As Boolean
     Dim laenge As Integer
-    Dim textframe As Boolean 'kennzeichnet, ob aktuelle variable durch ' ' geschützt ist
+    Dim im_text As Boolean 'kennzeichnet, ob aktuelle variable durch ' ' geschützt ist
     Dim datenzeile As String 'aktuell zu bearbeitende zeile
     Dim h As String 'hilfsstring
     Dim date_pos As Integer 'pointer auf aktuelle variable in datensatz?
@@ -1539,18 +1538,18 @@ L0:
 
     variabler = New System.Text.StringBuilder("")
     datenzeile = ""
-    hinweis = False
-    textframe = False
+    textfeld = False
+    im_text = False
 
-    ' hinweis:  true, eine variable mit ' ' läuft
+    ' textfeld: true, eine variable mit ' ' läuft
     '           false, es ist keine variable gerade eingeschlossen
 
     'b) Daten schreiben
     While Not EOF(3)
 
       variabler = New System.Text.StringBuilder("")
-      hinweis = False
-      textframe = False
+      textfeld = False
+      im_text = False
       datenzeile = LineInput(3)
       If datenzeile <> "" Then
         pos = pos + 1
@@ -1559,11 +1558,11 @@ L0:
         For i = 1 To datenzeile.Length
           'zeichen auselsen
           c = Mid(datenzeile, i, 1)
-          'textframe prüfen
+          'im_text prüfen
 
-          If c = "'" Then hinweis = True
+          If c = "'" Then textfeld = True
 
-          If Not hinweis Then
+          If Not textfeld Then
             'leerzeichen verarbeitung
             If c = " " Then
               'neue variable is gestartet
@@ -1591,9 +1590,9 @@ L0:
             End If
 
           Else
-            '"hinweis" ausgabe des textfeldes
+            '"textfeld" ausgabe des textfeldes
             ' string-kennzeichnung abgeschlossen?
-            If textframe Then
+            If im_text Then
               If c = "'" Then
 
                 var_inhalte(date_pos) = variabler.ToString
@@ -1603,7 +1602,7 @@ L0:
 
                 End If
 
-                textframe = False 'char-varaiable zu ende
+                im_text = False 'char-varaiable zu ende
                 If date_pos > var Then Exit For
               Else
                 variabler.Append(c)
@@ -1611,10 +1610,10 @@ L0:
             Else
               ''' startet ein textfeld
               If c = "'" Then
-                textframe = True
+                im_text = True
               Else
                 If c = " " Then
-                  hinweis = False
+                  textfeld = False
                   variabler = New System.Text.StringBuilder("")
                   'ausgabe in evtl. bestehende vorige variable
                 Else
