@@ -68,7 +68,7 @@ Partial Friend Class Form1
     Public Sub ReLoadForm(ByVal addEvents As Boolean)
         Form_Load()
         If addEvents Then
-            AddHandler Me.Closing, AddressOf Me.Form1_Closed
+            AddHandler Me.Closing, AddressOf Me.Form1_Closing
         End If
     End Sub
 
@@ -654,7 +654,7 @@ err1:
         og.Visible = False
     End Sub
 
-    Private Sub Form1_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Private Sub Form1_Closing(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         Dim result As System.Windows.Forms.DialogResult
 
         result = MessageBox.Show("Wenn Sie Änderungen nicht gespeichert haben, gehen diese verloren! Wollen Sie die Änderungen speichern?", "speichern", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
@@ -795,7 +795,7 @@ err1:
         Dim xi As Double
         Dim wert As String
         Dim schreib_wert As String = ""
-        Dim aornot As Double
+        Dim antwort As System.Windows.Forms.DialogResult
 
         On Error GoTo err1
 
@@ -803,11 +803,11 @@ err1:
         ' written.
         If ein_ok() Then
             If dialog Then
-                aornot = MessageBox.Show("Beim Speichern werden eventuell bestehende Variablendefinitionen überschrieben. Jetzt speichern?", "speichern", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+                antwort = MessageBox.Show("Beim Speichern werden eventuell bestehende Variablendefinitionen überschrieben. Jetzt speichern?", "speichern", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
             Else
-                aornot = System.Windows.Forms.DialogResult.Yes
+                antwort = System.Windows.Forms.DialogResult.Yes
             End If
-            If aornot = System.Windows.Forms.DialogResult.Yes Then
+            If antwort = System.Windows.Forms.DialogResult.Yes Then
                 FileOpen(1, datei, OpenMode.Output)
 
 
@@ -886,7 +886,7 @@ err1:
     End Sub
 
     Private Sub uebernehmen_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles uebernehmen.Click
-        Dim aornot As System.Windows.Forms.DialogResult
+        Dim antwort As System.Windows.Forms.DialogResult
         Dim leer As Boolean = True
         If Not label.Text = "" Then
             leer = False
@@ -905,8 +905,8 @@ err1:
         End If
 
         If leer = False Then
-            aornot = MessageBox.Show("Vorhandene Variablendefinition ändern?", "ändern", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
-            If aornot = System.Windows.Forms.DialogResult.Yes Then
+            antwort = MessageBox.Show("Vorhandene Variablendefinition ändern?", "ändern", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+            If antwort = System.Windows.Forms.DialogResult.Yes Then
                 leer = True
             End If
         End If

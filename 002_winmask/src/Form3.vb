@@ -197,14 +197,14 @@ Friend Class Form3
 	End Sub
 	
 	Private Sub loeschen_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles loeschen.Click
-		Dim aktu, band2 As Double
+		Dim aktu, regel As Double
 		Dim i As Integer
 		aktu = System.Math.Floor(Val(aktuell.Text))
 		'*** wird etwas gelöscht, was nicht zugewiesen ist
 		If sprung > 1 And aktu < sprung Then
-			For band2 = aktu To sprung - 1
+			For regel = aktu To sprung - 1
 				For i = 1 To 5
-					s_mat(i, band2) = s_mat(i, band2 + 1)
+					s_mat(i, regel) = s_mat(i, regel + 1)
 				Next 
 			Next 
 			sprung = sprung - 1

@@ -877,17 +877,17 @@ L2:
   End Sub
 
   Public Sub speichern()
-    Dim desicion As DialogResult
+    Dim antwort As DialogResult
     Dim s As String
     Dim builder As System.Text.StringBuilder
     s = ""
     builder = New System.Text.StringBuilder
 
-    desicion = MessageBox.Show("Datensatz speichern?", "speichern", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+    antwort = MessageBox.Show("Datensatz speichern?", "speichern", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 
     'Wert an datei anhängen
     'berechne stellenzuweisung
-    If desicion = DialogResult.Yes Then
+    If antwort = DialogResult.Yes Then
 
 
       ' In edit mode the record replaces line pos instead of being appended.
