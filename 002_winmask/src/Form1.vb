@@ -182,7 +182,7 @@ Partial Friend Class Form1
                         End If
                         g1 = g1 + 1
                         If g1 > 20 Then
-                            ganz1.Append(Microsoft.VisualBasic.ChrW(13) & Microsoft.VisualBasic.ChrW(10))
+                            ganz1.Append(vbCrLf)
                             g1 = 0
                         End If
                         ganz1.Append(i.ToString)
@@ -194,7 +194,7 @@ Partial Friend Class Form1
                             End If
                             g2 = g2 + 1
                             If g2 > 20 Then
-                                ganz2.Append(Microsoft.VisualBasic.ChrW(13) & Microsoft.VisualBasic.ChrW(10))
+                                ganz2.Append(vbCrLf)
                                 g2 = 0
                             End If
                             ganz2.Append(i.ToString)
@@ -205,7 +205,7 @@ Partial Friend Class Form1
                                 End If
                                 g4 = g4 + 1
                                 If g4 > 20 Then
-                                    ganz4.Append(Microsoft.VisualBasic.ChrW(13) & Microsoft.VisualBasic.ChrW(10))
+                                    ganz4.Append(vbCrLf)
                                     g4 = 0
                                 End If
                                 ganz4.Append(i.ToString)
@@ -221,7 +221,7 @@ Partial Friend Class Form1
                         End If
                         de4 = de4 + 1
                         If de4 > 20 Then
-                            dez4.Append(Microsoft.VisualBasic.ChrW(13) & Microsoft.VisualBasic.ChrW(10))
+                            dez4.Append(vbCrLf)
                             de4 = 0
                         End If
                         dez4.Append(i.ToString)
@@ -234,7 +234,7 @@ Partial Friend Class Form1
                 End If
                 ze = ze + 1
                 If ze > 20 Then
-                    zeichen.Append(Microsoft.VisualBasic.ChrW(13) & Microsoft.VisualBasic.ChrW(10))
+                    zeichen.Append(vbCrLf)
                     ze = 0
                 End If
                 zeichen.Append(i.ToString)
@@ -375,12 +375,12 @@ Partial Friend Class Form1
         PrintLine(1, "ende")
         FileClose(1)
         prog_hilf = "Almo Programm erfolgreich angelegt."
-        prog_hilf = prog_hilf & ChrW(13).ToString & "Programmname: " & alm
-        prog_hilf = prog_hilf & ChrW(13).ToString & "folgende Dateien werden erzeugt:"
-        prog_hilf = prog_hilf & ChrW(13).ToString & " "
-        prog_hilf = prog_hilf & ChrW(13).ToString & "ink-Datei: " & ink
-        prog_hilf = prog_hilf & ChrW(13).ToString & "nub-Datei: " & nub
-        prog_hilf = prog_hilf & ChrW(13).ToString & "dir-Datei: " & dir
+        prog_hilf = prog_hilf & vbCr & "Programmname: " & alm
+        prog_hilf = prog_hilf & vbCr & "folgende Dateien werden erzeugt:"
+        prog_hilf = prog_hilf & vbCr & " "
+        prog_hilf = prog_hilf & vbCr & "ink-Datei: " & ink
+        prog_hilf = prog_hilf & vbCr & "nub-Datei: " & nub
+        prog_hilf = prog_hilf & vbCr & "dir-Datei: " & dir
         MessageBox.Show(prog_hilf, System.Windows.Forms.Application.ProductName)
         Exit Sub
 err1:
@@ -684,16 +684,12 @@ err1:
             ugog_visible()
             'verhindern, dass Untere und Obere Grenze von DezimalZahlvariable auf ganzzahlvariable gesetzt werden.
             If Not ug.Text = "" Then
-                Dim bi As Double
                 ' Floor rounds down, not toward zero: 3.7 becomes 3 and -2.5 becomes -3.
-                bi = Math.Floor(Val(ug.Text))
-                ug.Text = bi
+                ug.Text = Math.Floor(Val(ug.Text))
             End If
 
             If Not og.Text = "" Then
-                Dim boi As Double
-                boi = Math.Floor(Val(og.Text))
-                og.Text = boi
+                og.Text = Math.Floor(Val(og.Text))
             End If
         End If
     End Sub
@@ -788,7 +784,6 @@ err1:
     End Sub
 
     Private Function sichern(ByRef dialog As Boolean) As Boolean
-        Dim strg As New System.Text.StringBuilder
         Dim tmp_sum As String = ""
         Dim tmp_o As String
         Dim tmp_u As String = ""
@@ -826,8 +821,7 @@ err1:
                         Else
                             tmp_o = komma(s_mat(5, xi).ToString)
                         End If
-                        strg = New System.Text.StringBuilder(s_mat(1, xi).ToString & "," & tmp_u & "," & s_mat(3, xi).ToString & "," & s_mat(4, xi).ToString & "," & tmp_o)
-                        PrintLine(1, strg.ToString)
+                        PrintLine(1, s_mat(1, xi).ToString & "," & tmp_u & "," & s_mat(3, xi).ToString & "," & s_mat(4, xi).ToString & "," & tmp_o)
                     Next xi
                     PrintLine(1, "s")
                 End If
@@ -835,13 +829,10 @@ err1:
                 ' skipping sprung lines after the row count.
                 PrintLine(1, var.ToString)
                 For xi = 1 To var
-                    strg = New System.Text.StringBuilder("")
                     If Not stringvar(xi) Then
-                        tmp_u = komma(u(xi).ToString)
-                        schreib_wert = tmp_u
+                        schreib_wert = komma(u(xi).ToString)
 
-                        tmp_o = komma(o(xi).ToString)
-                        wert = tmp_o
+                        wert = komma(o(xi).ToString)
                     Else
                         ' Text variables are saved with bounds 0 and 0; ug and og are hidden for
                         ' them.
@@ -860,8 +851,7 @@ err1:
                     If stringvar(xi) Then
                         tmp_sum = "2"
                     End If
-                    strg.Append(xi.ToString & "," & Chr(34).ToString & lbl(xi) & Chr(34).ToString & "," & laen(xi).ToString & "," & schreib_wert & "," & wert & "," & Chr(34).ToString & an(xi) & Chr(34).ToString & "," & tmp_sum)
-                    PrintLine(1, strg.ToString)
+                    PrintLine(1, xi.ToString & "," & ControlChars.Quote & lbl(xi) & ControlChars.Quote & "," & laen(xi).ToString & "," & schreib_wert & "," & wert & "," & ControlChars.Quote & an(xi) & ControlChars.Quote & "," & tmp_sum)
                 Next xi
                 FileClose(1)
                 sichern = True
@@ -1051,7 +1041,7 @@ err1:
         Form6.Show()
         Dim typ, genutzt, sprunge As String
         Dim i, j As Integer
-        For i = 1 To CInt(var)
+        For i = 1 To var
             If dez(i) = True Then
                 typ = "Dezimalzahl"
             Else
@@ -1066,7 +1056,7 @@ err1:
             ' sprunge is "ja" when the variable is in column 1 of any s_mat row. genutzt is "ja"
             ' when it lies between columns 3 and 4 of any row.
             If sprung >= 1 Then
-                For j = 1 To CInt(sprung)
+                For j = 1 To sprung
                     If s_mat(1, j) = i Then sprunge = "ja"
                     If i >= s_mat(3, j) And i <= s_mat(4, j) Then genutzt = "ja"
                 Next

@@ -112,8 +112,8 @@ Friend Class Form3
 		Call combozuweis()
 		sprung = 1
 		s_mat = New Double(5, 1) {}
-		anzahl.Text = CStr(1)
-		aktuell.Text = CStr(1)
+		anzahl.Text = "1"
+		aktuell.Text = "1"
 		ursprung.Text = ""
 		cvon.Text = ""
 		cbis.Text = ""
@@ -290,8 +290,7 @@ Friend Class Form3
 	Public Function ValidateInput() As Boolean
 		' dient der Eingabe Prüfung, bevor alles gespeichert wird
 		Dim c As Integer
-		Dim okay As Boolean = False
-		okay = True
+		Dim okay As Boolean = True
 		'***** wurde gar nichts oder nur die voreinstellungen definiert?
 		If sprung < 1 Then Return okay
 		If sprung = 1 And ursprung.Text = "" And urwert.Text = "" And urcheck.CheckState = System.Windows.Forms.CheckState.Unchecked And cvon.Text = "" And cbis.Text = "" And sprungwert.Text = "" And sprungcheck.CheckState = System.Windows.Forms.CheckState.Unchecked Then Return okay

@@ -72,8 +72,6 @@ A:
         Dim speicher As String
         Dim spstr As String
         Dim c, x As Integer
-        Dim zahl As Double
-        Dim inText As String
         dateiname = file_text.Text
         'export nach spss
         If dateiname = "" Then GoTo f1
@@ -180,8 +178,7 @@ A:
                         ElseIf Zeichen = "k" Or Zeichen = "w" Then
                             ' This value is a sentinel for a missing value, and the check before
                             ' writing turns it into SPSS system-missing.
-                            zahl = -1.0E+308
-                            z = zahl.ToString
+                            z = (-1.0E+308).ToString
                         Else
                             z = z & Zeichen
                         End If
@@ -253,8 +250,7 @@ A:
         FileClose(2)
         spssCloseWrite(Cout)
         If Namensfehler = True Then
-            inText = "Für mindestens eine Variable war der vorhandene Variablenname nicht SPSS-kompartibel. Es wurde statt dessen die Variablennummer als Name verwendet!"
-            MessageBox.Show(inText, Application.ProductName)
+            MessageBox.Show("Für mindestens eine Variable war der vorhandene Variablenname nicht SPSS-kompartibel. Es wurde statt dessen die Variablennummer als Name verwendet!", Application.ProductName)
         End If
         MessageBox.Show("Spss-file als " & dateiname & " erfolgreich angelegt.", Application.ProductName)
         Exit Sub

@@ -1,6 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports VB = Microsoft.VisualBasic
 Partial Friend Class Form5
     Inherits System.Windows.Forms.Form
     Private visualControls() As String = New String() {"components", "ToolTipMain", "cd5Save", "lab_comb", "lab_name", "lab_number", "Frame3", "lab_yes", "lab_none", "Frame2", "Command2", "com_ex", "mis_empty", "mis_kw", "Label3", "Frame1", "ex_file", "Label2", "Label1"}
@@ -219,16 +218,16 @@ ex_error:
                     If stringvar(v) = False Then
                         If werte(v) <= -1.0E+308 Then
                             If Me.mis_kw.Checked Then
-                                a2 = a2 & ChrW(34) & "kw" & ChrW(34)
+                                a2 = a2 & ControlChars.Quote & "kw" & ControlChars.Quote
                             Else
                                 ' A single space gives a blank cell.
                                 a2 = a2 & " "
                             End If
                         Else
-                            a2 = a2 & ChrW(34) & werte(v) & ChrW(34)
+                            a2 = a2 & ControlChars.Quote & werte(v) & ControlChars.Quote
                         End If
                     Else
-                        a2 = a2 & ChrW(34) & texte(v) & ChrW(34)
+                        a2 = a2 & ControlChars.Quote & texte(v) & ControlChars.Quote
                     End If
                     If v < var Then a2 = a2 & ";"
                 Next v
@@ -240,8 +239,7 @@ ex_error:
         FileClose(3)
         FileClose(2)
 
-        a2 = "Excel File als " & ex_file.Text & " erfolgreich erstellt."
-        MessageBox.Show(a2, Application.ProductName)
+        MessageBox.Show("Excel File als " & ex_file.Text & " erfolgreich erstellt.", Application.ProductName)
         Me.Close()
         Exit Sub
 schwerer_fehler:
