@@ -33,9 +33,8 @@ Module Eingabepruefung
     l = s1.Length
     For i As Integer = 1 To l
       s2 = Mid(s1, i, 1)
-      ' Every comma (code 44) becomes a point. For example, "3,5" gives "3.5", and "12" stays
-      ' "12".
-      If Asc(s2(0)) = 44 Then s2 = CChar(".").ToString
+      ' Every comma becomes a point. For example, "3,5" gives "3.5", and "12" stays "12".
+      If s2 = "," Then s2 = "."
       builder.Append(s2)
     Next
     Return builder.ToString

@@ -88,8 +88,6 @@ Partial Friend Class Form1
     End If
   End Sub
 
-  Private Property CommonDialog1 As Object
-
   Public Sub aus_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles aus.Click
     unedit()
   End Sub
@@ -113,9 +111,7 @@ Partial Friend Class Form1
 
     Dim cr As Integer 'Eingabe am Tastatur
     Dim v As Integer 'variablennummer
-    Dim p1 As String 'Messagebox-variable
     cr = Asc(eventArgs.KeyChar)
-    p1 = ""
     ok = True
 
     ' A comma is turned into a point before the character checks and before it reaches the box,
@@ -149,8 +145,7 @@ Partial Friend Class Form1
 
       Else
         'Wert unerlaubt
-        p1 = "Wert ausserhalb Ober- oder Untergrenze (" & ug(v).ToString & " / " & og(v).ToString & ")"
-        MessageBox.Show(p1, Application.ProductName)
+        MessageBox.Show("Wert ausserhalb Ober- oder Untergrenze (" & ug(v).ToString & " / " & og(v).ToString & ")", Application.ProductName)
         eingab.Text = ""
         ' ok = False tells save_Click that the simulated Enter was refused.
         ok = False
@@ -193,7 +188,6 @@ Partial Friend Class Form1
 
     Dim s1 As String
     Dim tempfile As String
-    s1 = ""
 
     s1 = Path.GetDirectoryName(datendatei)
 
@@ -206,8 +200,8 @@ Partial Friend Class Form1
     Vorschau.Show()
     On Error GoTo L0
     'dateiinhalt in vorschau kopieren
-    Vorschau.RtfData.LoadFile(s1 & "\tempfile.txt", RichTextBoxStreamType.PlainText)
-    File.Delete(s1 & "\tempfile.txt")
+    Vorschau.RtfData.LoadFile(tempfile, RichTextBoxStreamType.PlainText)
+    File.Delete(tempfile)
     Exit Sub
 
 L0:
@@ -244,7 +238,6 @@ L0:
       End If
 
       'Abfrage auf maximale Laenge
-      v = Val(varnum.Text)
       ' Backspace (8) stays allowed at the limit, so a full text can still be shortened.
       If Len(Texteingabe.Text) >= laen(v) And cr <> 8 Then
         cr = 0
@@ -260,15 +253,11 @@ L0:
 
     'key up behandlung bei zahleneingabe
     Dim cr As Integer 'Eingabe am Tastatur
-    Dim shiftstatus As Integer 'status der großbuchstaben
     Dim v As Integer 'variablennummer
-    Dim p1 As String 'Messagebox-variable
     cr = eventArgs.KeyCode
-    shiftstatus = IIf(eventArgs.Shift, 1, 0)
-    p1 = ""
 
     ' Enter was already taken by eingab_KeyPress, so only other keys trigger the auto-advance.
-    If cr = 13 Then
+    If cr = Keys.Enter Then
       'enter ist behandelt
     Else
       v = Val(varnum.Text)
@@ -282,8 +271,7 @@ L0:
           wert(v) = Val(eingab.Text)
           naechste_frage(v)
         Else
-          p1 = "Wert ausserhalb Ober- oder Untergrenze (" & ug(v).ToString & " / " & og(v).ToString & ")"
-          MessageBox.Show(p1, Application.ProductName)
+          MessageBox.Show("Wert ausserhalb Ober- oder Untergrenze (" & ug(v).ToString & " / " & og(v).ToString & ")", Application.ProductName)
           eingab.Text = ""
 
         End If
@@ -356,7 +344,6 @@ L0:
     Dim textfeld As Boolean = False
     Dim im_text As Boolean = False
     Dim n As Integer
-    Dim t As Double
 
     ' Each line holds one record: fields separated by single spaces, text in apostrophes, an empty
     ' number as "kw". For example: 12 kw 'ab' 3.5
@@ -399,8 +386,7 @@ L0:
                 If c = "k" Or c = "w" Then
                   ' Both letters of "kw" put the marker into the buffer, so "kw" yields a single
                   ' marker, which Val reads back as -1E+308.
-                  t = -10 ^ 308
-                  datenstruktur = t.ToString
+                  datenstruktur = (-10 ^ 308).ToString
                 Else
                   datenstruktur = datenstruktur & c
                 End If
@@ -878,10 +864,7 @@ L2:
 
   Public Sub speichern()
     Dim antwort As DialogResult
-    Dim s As String
     Dim builder As System.Text.StringBuilder
-    s = ""
-    builder = New System.Text.StringBuilder
 
     antwort = MessageBox.Show("Datensatz speichern?", "speichern", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 
@@ -971,7 +954,6 @@ L0:
     If pos > Val(anzahl.Text) Or pos < 1 Then GoTo L0
     On Error GoTo L0
 
-    builder = New System.Text.StringBuilder("")
     For d As Integer = 1 To var
       If Not textvar(d) Then
         If wert(d) <= -10 ^ 308 Then
@@ -1124,13 +1106,9 @@ L0:
   End Sub
 
   Private Sub Form1_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-    Dim Cancel As Integer = IIf(eventArgs.Cancel, 1, 0)
-    Dim UnloadMode As Integer = eventArgs.CloseReason
     ' Closing the window offers to save a filled record without the quit question of sraus(0),
     ' unless sraus(0) has already offered it and asked to quit.
     If Not endProcess Then sraus(1)
-    ' Cancel is written back unchanged, so the close is not stopped here.
-    eventArgs.Cancel = Not Cancel = 0
   End Sub
 
   Private Sub letzer_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles letzer.Click
@@ -1189,10 +1167,8 @@ L0:
     End If
 
     If modus = 0 Then
-      i = 0
       i = MessageBox.Show("Programm beenden?", "beenden", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
-      ' 6 is DialogResult.Yes.
-      If i = 6 Then
+      If i = DialogResult.Yes Then
         endProcess = True
         Me.Close()
       End If
@@ -1240,10 +1216,7 @@ L0:
   Private Function ein_ok() As Boolean
 
     Dim k As Integer
-    Dim p1 As String
 
-    ein_ok = False
-    p1 = ""
     k = Val(varnum.Text)
 
     ein_ok = True
@@ -1255,8 +1228,7 @@ L0:
         ' Eine leere Eingabe ist immer ok - keine Prüfungen bei Enter
 
       ElseIf Val(eingab.Text) < ug(k) Or Val(eingab.Text) > og(k) Then
-        p1 = "Wert ausserhalb Ober- oder Untergrenze (" & ug(k).ToString & " / " & og(k).ToString & ")"
-        MessageBox.Show(p1, Application.ProductName)
+        MessageBox.Show("Wert ausserhalb Ober- oder Untergrenze (" & ug(k).ToString & " / " & og(k).ToString & ")", Application.ProductName)
         eingab.Text = ""
         ein_ok = False
       End If
@@ -1515,7 +1487,7 @@ L0:
         If Mid(datenzeile, pos, 1) = "|" And i > 1000 Then
           If laenge < i Then laenge = i
           i = 0
-          datenbuilder.Append(CChar(Chr(13)).ToString & CChar(Chr(10)).ToString)
+          datenbuilder.Append(vbCrLf)
         End If
       Next
       'datenzeile abspeichern
@@ -1644,7 +1616,7 @@ L0:
             datenbuilder.Append(Mid(datenzeile, date_pos, 1))
             If Mid(datenzeile, date_pos, 1) = "|" And i > 1000 Then
               i = 0
-              datenbuilder.Append(CChar(Chr(13)).ToString & CChar(Chr(10)).ToString)
+              datenbuilder.Append(vbCrLf)
             End If
           Next
 
