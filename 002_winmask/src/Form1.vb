@@ -149,7 +149,7 @@ Partial Friend Class Form1
         Dim ganz2 As New System.Text.StringBuilder
         Dim ganz4 As New System.Text.StringBuilder
         Dim dez4 As New System.Text.StringBuilder
-        Dim zeichen As New System.Text.StringBuilder
+        Dim zeichenvariablen As New System.Text.StringBuilder
         Dim g1, g2, g4, de4, ze, q As Integer
         q = 0
         g1 = 0
@@ -229,15 +229,15 @@ Partial Friend Class Form1
                 End If
 
             Else
-                If zeichen.ToString <> "" Then
-                    zeichen.Append(",")
+                If zeichenvariablen.ToString <> "" Then
+                    zeichenvariablen.Append(",")
                 End If
                 ze = ze + 1
                 If ze > 20 Then
-                    zeichen.Append(vbCrLf)
+                    zeichenvariablen.Append(vbCrLf)
                     ze = 0
                 End If
-                zeichen.Append(i.ToString)
+                zeichenvariablen.Append(i.ToString)
             End If
         Next i
 
@@ -249,7 +249,7 @@ Partial Friend Class Form1
         FileOpen(1, alm, OpenMode.Output)
         PrintLine(1, "Vereinbare V=" & (var + 20).ToString & ";")
         'sämtliche variablen vereinbaren
-        If zeichen.ToString <> "" Then
+        If zeichenvariablen.ToString <> "" Then
             PrintLine(1, "ZVlaenge=239;")
         End If
 
@@ -266,7 +266,7 @@ Partial Friend Class Form1
         Dim x As Integer
 
         ' Without text variables, all variables form the single range V1:var.
-        If zeichen.ToString = "" Then
+        If zeichenvariablen.ToString = "" Then
             prog_hilf = "  Quantitative_V=V1:" & var.ToString & ";"
 
         Else
@@ -309,7 +309,7 @@ Partial Friend Class Form1
         PrintLine(1, prog_hilf)
         PrintLine(1, "Ende_Programmparameter")
         PrintLine(1, "")
-        If zeichen.ToString <> "" Then
+        If zeichenvariablen.ToString <> "" Then
 
             q = 0
             prog_hilf = "Zeichenvariable="
@@ -346,9 +346,9 @@ Partial Friend Class Form1
             PrintLine(1, "Dezimalzahlvariable 4 Byte= V" & dez4.ToString & ";")
 
         End If
-        If zeichen.ToString <> "" Then
+        If zeichenvariablen.ToString <> "" Then
             ' q counted every text variable above; ze restarts at each line break.
-            PrintLine(1, "ZV_laenge V" & zeichen.ToString & "=" & q.ToString & "*239;")
+            PrintLine(1, "ZV_laenge V" & zeichenvariablen.ToString & "=" & q.ToString & "*239;")
 
         End If
 

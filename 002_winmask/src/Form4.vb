@@ -45,7 +45,7 @@ Friend Partial Class Form4
     End Sub
     Public Function ChooseSavFile() As String
         ChooseSavFile = String.Empty
-        On Error GoTo A
+        On Error GoTo err1
         MessageBox.Show("bitte SPSS .sav-File angeben.", "SPSS Datenfile", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         With CD4Save
             .Filter = "SPSS Data File (*.sav)|*.sav"
@@ -56,7 +56,7 @@ Friend Partial Class Form4
             ChooseSavFile = .FileName
         End With
         Exit Function
-A:
+err1:
         Return ""
     End Function
     Private Sub savexport()
