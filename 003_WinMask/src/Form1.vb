@@ -1530,7 +1530,7 @@ L0:
         For i = 1 To datenzeile.Length
           'zeichen auselsen
           c = Mid(datenzeile, i, 1)
-          'im_text prüfen
+          'textfeld prüfen
 
           If c = "'" Then textfeld = True
 
